@@ -22,6 +22,9 @@ Public Class Dialog2
         Next
         ShikiBanComboBox.Items.Add("".ToString)
         ShikiBanComboBox.EndUpdate()
+        ' Mono closes as soon as a clicked button sets DialogResult, before its Click runs, so
+        ' ClearButton holds none and ClearButton_Click asks for Cancel once "Clear" is set.
+        ClearButton.DialogResult = System.Windows.Forms.DialogResult.None
 
         Me.Focus()
         ShikiBanComboBox.Select()
@@ -112,12 +115,13 @@ Public Class Dialog2
         IraiBunLabel.Text = "[]式"
         ShikiBanComboBox.Select()
         ResultJudge = "Clear"
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
     ''' <summary>
-    ''' ClearButton is also the CancelButton, so Clear and Esc close the form. Its click runs first
-    ''' and sets "Clear", which falls to Case Else, so the close is cancelled and the dialog stays
-    ''' open. A later title-bar close then sends "隠さん".
+    ''' ClearButton is also the CancelButton, so Clear and Esc close the form. Its click sets "Clear"
+    ''' before it asks for the close, and "Clear" falls to Case Else, so the close is cancelled and
+    ''' the dialog stays open. A later title-bar close then sends "隠さん".
     ''' </summary>
     Private Sub Dialog1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Select Case ResultJudge

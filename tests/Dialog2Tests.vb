@@ -129,4 +129,20 @@ Public Class Dialog2Tests
                                            End Sub)
         Assert.Equal({"exit"}, Lines)
     End Sub
+
+    <Fact>
+    Public Sub ClearAndEscResetAndStayOpen()
+        Dim Lines As String() = RunProgram(
+            Sub(Dialog)
+                Choose(Dialog, "2", "3x", "")
+                Dialog.ClearButton.PerformClick()
+            End Sub,
+            Sub(Dialog)
+                Assert.Equal({"[]式", "", ""}, {Dialog.IraiBunLabel.Text, Dialog.ShikiBanComboBox.Text, Dialog.IraiShikiTextBox.Text})
+                Choose(Dialog, "2", "3x", "")
+                PressKey(Dialog, Keys.Escape)
+            End Sub,
+            Sub(Dialog) Assert.Equal({"[]式", "", ""}, {Dialog.IraiBunLabel.Text, Dialog.ShikiBanComboBox.Text, Dialog.IraiShikiTextBox.Text}))
+        Assert.Equal({"隠さん"}, Lines)
+    End Sub
 End Class
