@@ -43,12 +43,12 @@ Public Class Dialog2
     End Sub
 
 
-    Private Sub ShikibanComboBox_Selected(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShikiBanComboBox.SelectedIndexChanged
+    Private Sub ShikiBanComboBox_Selected(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShikiBanComboBox.SelectedIndexChanged
 
     End Sub
 
 
-    Private Sub ShikibanComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShikiBanComboBox.SelectedIndexChanged
+    Private Sub ShikiBanComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShikiBanComboBox.SelectedIndexChanged
         IraiBunHyoji()
     End Sub
 
@@ -58,7 +58,7 @@ Public Class Dialog2
     Private Sub IraiNaiyoComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IraiNaiyoComboBox.SelectedIndexChanged
         IraiBunHyoji()
     End Sub
-    Private Sub SikiHyojiLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShikiHyojiLabel.Click
+    Private Sub ShikiHyojiLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShikiHyojiLabel.Click
 
     End Sub
     ''' <summary>
@@ -123,7 +123,7 @@ Public Class Dialog2
     ''' before it asks for the close, and "Clear" falls to Case Else, so the close is cancelled and
     ''' the dialog stays open. A later title-bar close then sends "隠さん".
     ''' </summary>
-    Private Sub Dialog1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Dialog2_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Select Case ResultJudge
             Case "OK"
                 WindowCommand = IraiBunLabel.Text
