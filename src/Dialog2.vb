@@ -20,7 +20,7 @@ Public Class Dialog2
         For ComboCount = 1 To MaxShikiNo - 1
             ShikiBanComboBox.Items.Add(ComboCount.ToString)
         Next
-        ShikiBanComboBox.Items.Add("".ToString)
+        ShikiBanComboBox.Items.Add("")
         ShikiBanComboBox.EndUpdate()
         ' Mono closes as soon as a clicked button sets DialogResult, before its Click runs, so
         ' ClearButton holds none and ClearButton_Click asks for Cancel once "Clear" is set.
@@ -66,16 +66,13 @@ Public Class Dialog2
     ''' give "[2]式に3xを足す。".
     ''' </summary>
     Private Sub IraiBunHyoji()
-        Dim SSCIS As String
         ' Shows every input first, so a choice that hides some of them does not leave them hidden
         ' for the next choice.
         ShikiBanComboBox.Visible = True
         ShikiHyojiLabel.Visible = True
         IraiShikiTextBox.Visible = True
 
-        SSCIS = IraiNaiyoComboBox.Text
-
-        Select Case SSCIS
+        Select Case IraiNaiyoComboBox.Text
             Case "を足す。", "を掛ける。"
                 ShikiHyojiLabel.Text = "式に"
                 IraiBunLabel.Text = "[" & ShikiBanComboBox.Text & "]" & ShikiHyojiLabel.Text & IraiShikiTextBox.Text & IraiNaiyoComboBox.Text
